@@ -1,0 +1,214 @@
+Imports Microsoft.Win32
+Public Class Form1
+    Dim key As RegistryKey = Registry.LocalMachine
+    Dim subkey As RegistryKey
+    Dim subkey1 As RegistryKey
+
+    Public version As String = "1.0"
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' Overwrites the designer's fixed "1.0" with the version field.
+        Label2.Text = version
+
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim url As String = "http://www.gameshop.example/products/Battlefield-3-LIMITED-EDITION-CD-Key-for-Origin-%252d-Scan.html"
+
+        Process.Start(url)
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        Dim language As String = "en"
+        Dim language1 As String = "English"
+
+        ' Writing under HKLM needs elevation, so the check comes before any key is opened; Close
+        ' does not end this handler, hence the Exit Sub.
+        If Not My.User.IsInRole(ApplicationServices.BuiltInRole.Administrator) Then
+
+            MsgBox("THIS PROGRAM IS NOT BEING RUN AS ADMINISTRATOR, so cannot complete the language change! PLEASE RIGHT CLICK THE PROGRAM AND PRESS 'RUN AS ADMINISTRATOR' OR THE PROGRAM WILL NOT WORK!")
+            Me.Close()
+            Exit Sub
+        End If
+
+        ' The buttons share GroupBox1, so at most one is checked; if none is, the defaults "en"
+        ' and "English" are written.
+        If RadioButton1.Checked = True Then
+
+            language = "en_US"
+            language1 = "English"
+
+        End If
+
+        If RadioButtonde.Checked = True Then
+
+            language = "de_DE"
+            language1 = "German"
+
+        End If
+
+
+        If RadioButtonpl.Checked = True Then
+
+            language = "pl_PL"
+            language1 = "Polish"
+
+        End If
+
+
+        If RadioButtones.Checked = True Then
+
+            language = "es"
+            language1 = "Spanish"
+
+        End If
+
+
+        If RadioButtonfr.Checked = True Then
+
+            language = "fr_FR"
+            language1 = "French"
+
+        End If
+
+
+        If RadioButtonit.Checked = True Then
+
+            language = "it_IT"
+            language1 = "Italian"
+
+        End If
+
+
+        If RadioButtonru.Checked = True Then
+
+            language = "ru_RU"
+            language1 = "Russian"
+
+        End If
+
+
+        Dim ff As Boolean
+        ' This folder exists only on 64-bit Windows, where 32-bit programs keep their HKLM
+        ' SOFTWARE keys under Wow6432Node.
+        Dim pathExists1 As String = "C:\Program Files (x86)"
+        ff = System.IO.Directory.Exists(pathExists1)
+        If ff = True Then
+
+            ' Opened writable so SetValue works; OpenSubKey returns Nothing when the key is
+            ' absent, and the later calls then throw into their Catch blocks.
+            subkey1 = key.OpenSubKey("SOFTWARE\Wow6432Node\EA Games\Battlefield 3", True)
+            subkey = key.OpenSubKey("SOFTWARE\Wow6432Node\Electronic Arts\Battlefield 3", True)
+
+
+        Else
+
+            subkey = key.OpenSubKey("SOFTWARE\Electronic Arts\Battlefield 3", True)
+            subkey1 = key.OpenSubKey("SOFTWARE\EA Games\Battlefield 3", True)
+
+
+        End If
+
+
+        'SOFTWARE\Wow6432Node\EA Games\Battlefield 3
+
+        Try
+
+            ' Each key is written in its own Try, so a missing key does not stop the write to the
+            ' other.
+            subkey1.SetValue("Locale", language)
+        Catch ex As Exception
+            MessageBox.Show("error I think.1")
+
+        End Try
+
+        Try
+        subkey.SetValue("Locale", language)
+        Catch ex As Exception
+            MessageBox.Show("error I think.1")
+
+        End Try
+
+
+        Try
+        subkey.SetValue("Locale", language)
+        subkey.SetValue("Language", language1)
+        Catch ex As Exception
+            MessageBox.Show("error I think.2")
+
+
+        End Try
+
+        ' Errors here are swallowed with no message, so a missing GDFBinary value leaves the key
+        ' unchanged silently.
+        Try
+            Dim strTest As String
+            strTest = subkey.GetValue("GDFBinary")
+            ' Replace returns the text unchanged when the ru_RU name is absent, so only that one
+            ' file name is ever rewritten.
+            strTest = Replace(strTest, "GDFBinary_ru_RU.dll", "GDFBinary_en_US.dll")
+            subkey.SetValue("GDFBinary", strTest)
+        Catch ex As Exception
+
+        End Try
+
+
+
+
+        Try
+            Dim strTest1 As String
+            strTest1 = subkey1.GetValue("GDFBinary")
+            strTest1 = Replace(strTest1, "GDFBinary_ru_RU.dll", "GDFBinary_en_US.dll")
+            subkey1.SetValue("GDFBinary", strTest1)
+
+        Catch ex As Exception
+
+
+        End Try
+MessageBox.Show("Language change done!! You can now start the game and the game will function in your preferred language. If it doesn't work then please press 'check for program updates' and use the language change manually")
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
+
+    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
+
+        Dim url As String = "http://www.gameshop.example"
+
+
+
+        Process.Start("http://www.gameshop.example/products/Battlefield-3-LIMITED-EDITION-CD-Key-for-Origin-%252d-Scan.html")
+
+
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+
+        Dim url As String = "http://www.gameshop.example"
+
+
+
+        Process.Start("http://www.gameshop.example/battlefield-3-origin/bf3lang.html")
+
+
+    End Sub
+
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
+
+        Dim url As String = "http://www.gameshop.example"
+
+        Process.Start("http://www.gameshop.example/products/Battlefield-3-LIMITED-EDITION-CD-Key-for-Origin-%252d-Scan.html")
+
+    End Sub
+
+    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+
+End Class
