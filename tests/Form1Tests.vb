@@ -8,6 +8,8 @@ Public Class Form1Tests
     Implements IDisposable
 
     Private Shared ReadOnly work As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    ' Form1 checks this name relative to the working directory, which is work.
+    Private Shared ReadOnly programFilesX86 As String = Path.Combine(work, "C:\Program Files (x86)")
     Private ReadOnly home As String = Environment.CurrentDirectory
     Private form As New Form1
 
@@ -30,7 +32,7 @@ Public Class Form1Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         form.Dispose()
         Environment.CurrentDirectory = home
-        If Directory.Exists(Path.Combine(work, "C:\Program Files (x86)")) Then Directory.Delete(Path.Combine(work, "C:\Program Files (x86)"))
+        If Directory.Exists(programFilesX86) Then Directory.Delete(programFilesX86)
     End Sub
 
     Private Shared Function MakeKey(name As String) As RegistryKey
@@ -158,14 +160,15 @@ Public Class Form1Tests
         form.RadioButtonfr.Checked = True
         Dim shown = Click(form.Button1)
         Assert.Contains("Language change done!!", shown.Last())
-        Assert.NotEmpty(shown.Take(shown.Count - 1))
-        Assert.All(shown.Take(shown.Count - 1), Sub(text) Assert.Contains("error I think.", text))
+        Dim errors = shown.Take(shown.Count - 1).ToList()
+        Assert.NotEmpty(errors)
+        Assert.All(errors, Sub(text) Assert.Contains("error I think.", text))
         Assert.Equal("fr_FR", Value("SOFTWARE\" & other & "\Battlefield 3", "Locale"))
     End Sub
 
     <Fact>
     Public Sub ActivateOn64BitWindowsWritesTheWow6432NodeKeys()
-        Directory.CreateDirectory(Path.Combine(work, "C:\Program Files (x86)"))
+        Directory.CreateDirectory(programFilesX86)
         form.Show()
         form.RadioButtonpl.Checked = True
         Click(form.Button1)
