@@ -92,6 +92,7 @@ Public Class Form1
 
 
         Dim ff As Boolean
+        Dim failed As Boolean
         ' This folder exists only on 64-bit Windows, where 32-bit programs keep their HKLM
         ' SOFTWARE keys under Wow6432Node.
         Dim pathExists1 As String = "C:\Program Files (x86)"
@@ -121,14 +122,16 @@ Public Class Form1
             ' other.
             subkey1.SetValue("Locale", language)
         Catch ex As Exception
-            MessageBox.Show("error I think.1")
+            MessageBox.Show("error I think.1 The EA Games\Battlefield 3 key is missing or cannot be written, so the language change is not complete.")
+            failed = True
 
         End Try
 
         Try
         subkey.SetValue("Locale", language)
         Catch ex As Exception
-            MessageBox.Show("error I think.1")
+            MessageBox.Show("error I think.1 The Electronic Arts\Battlefield 3 key is missing or cannot be written, so the language change is not complete.")
+            failed = True
 
         End Try
 
@@ -137,7 +140,8 @@ Public Class Form1
         subkey.SetValue("Locale", language)
         subkey.SetValue("Language", language1)
         Catch ex As Exception
-            MessageBox.Show("error I think.2")
+            MessageBox.Show("error I think.2 The language values of the Electronic Arts\Battlefield 3 key could not be written, so the language change is not complete.")
+            failed = True
 
 
         End Try
@@ -168,7 +172,9 @@ Public Class Form1
 
 
         End Try
-MessageBox.Show("Language change done!! You can now start the game and the game will function in your preferred language. If it doesn't work then please press 'check for program updates' and use the language change manually")
+        subkey?.Close()
+        subkey1?.Close()
+If Not failed Then MessageBox.Show("Language change done!! You can now start the game and the game will function in your preferred language. If it doesn't work then please press 'check for program updates' and use the language change manually")
 
     End Sub
 

@@ -91,6 +91,11 @@ Public Class Form1Tests
         Dim shown = Click(form.Button1)
         Assert.Contains("Language change done!!", Assert.Single(shown))
         AssertLanguage("SOFTWARE", "de_DE", "German")
+        ' The keys opened for writing are closed when the handler ends.
+        For Each field In {"subkey", "subkey1"}
+            Dim handle = CType(GetType(Form1).GetField(field, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form), RegistryKey)
+            Assert.Throws(Of ObjectDisposedException)(Function() handle.GetValue("Locale"))
+        Next
     End Sub
 
     <Fact>
@@ -159,10 +164,9 @@ Public Class Form1Tests
         form.Show()
         form.RadioButtonfr.Checked = True
         Dim shown = Click(form.Button1)
-        Assert.Contains("Language change done!!", shown.Last())
-        Dim errors = shown.Take(shown.Count - 1).ToList()
-        Assert.NotEmpty(errors)
-        Assert.All(errors, Sub(text) Assert.Contains("error I think.", text))
+        Assert.NotEmpty(shown)
+        Assert.All(shown, Sub(text) Assert.Contains("error I think.", text))
+        Assert.All(shown, Sub(text) Assert.Contains(absent & "\Battlefield 3 key", text))
         Assert.Equal("fr_FR", Value("SOFTWARE\" & other & "\Battlefield 3", "Locale"))
     End Sub
 
