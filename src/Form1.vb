@@ -1,8 +1,8 @@
 Imports Microsoft.Win32
 Public Class Form1
     Dim key As RegistryKey = Registry.LocalMachine
-    Dim subkey As RegistryKey
-    Dim subkey1 As RegistryKey
+    Dim electronicArtsKey As RegistryKey
+    Dim eaGamesKey As RegistryKey
 
     Public version As String = "1.0"
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -101,14 +101,14 @@ Public Class Form1
 
             ' Opened writable so SetValue works; OpenSubKey returns Nothing when the key is
             ' absent, and the later calls then throw into their Catch blocks.
-            subkey1 = key.OpenSubKey("SOFTWARE\Wow6432Node\EA Games\Battlefield 3", True)
-            subkey = key.OpenSubKey("SOFTWARE\Wow6432Node\Electronic Arts\Battlefield 3", True)
+            eaGamesKey = key.OpenSubKey("SOFTWARE\Wow6432Node\EA Games\Battlefield 3", True)
+            electronicArtsKey = key.OpenSubKey("SOFTWARE\Wow6432Node\Electronic Arts\Battlefield 3", True)
 
 
         Else
 
-            subkey = key.OpenSubKey("SOFTWARE\Electronic Arts\Battlefield 3", True)
-            subkey1 = key.OpenSubKey("SOFTWARE\EA Games\Battlefield 3", True)
+            electronicArtsKey = key.OpenSubKey("SOFTWARE\Electronic Arts\Battlefield 3", True)
+            eaGamesKey = key.OpenSubKey("SOFTWARE\EA Games\Battlefield 3", True)
 
 
         End If
@@ -120,7 +120,7 @@ Public Class Form1
 
             ' Each key is written in its own Try, so a missing key does not stop the write to the
             ' other.
-            subkey1.SetValue("Locale", language)
+            eaGamesKey.SetValue("Locale", language)
         Catch ex As Exception
             MessageBox.Show("error I think.1 The EA Games\Battlefield 3 key is missing or cannot be written, so the language change is not complete.")
             failed = True
@@ -128,7 +128,7 @@ Public Class Form1
         End Try
 
         Try
-        subkey.SetValue("Locale", language)
+        electronicArtsKey.SetValue("Locale", language)
         Catch ex As Exception
             MessageBox.Show("error I think.1 The Electronic Arts\Battlefield 3 key is missing or cannot be written, so the language change is not complete.")
             failed = True
@@ -137,8 +137,8 @@ Public Class Form1
 
 
         Try
-        subkey.SetValue("Locale", language)
-        subkey.SetValue("Language", language1)
+        electronicArtsKey.SetValue("Locale", language)
+        electronicArtsKey.SetValue("Language", language1)
         Catch ex As Exception
             MessageBox.Show("error I think.2 The language values of the Electronic Arts\Battlefield 3 key could not be written, so the language change is not complete.")
             failed = True
@@ -150,11 +150,11 @@ Public Class Form1
         ' unchanged silently.
         Try
             Dim strTest As String
-            strTest = subkey.GetValue("GDFBinary")
+            strTest = electronicArtsKey.GetValue("GDFBinary")
             ' Replace returns the text unchanged when the ru_RU name is absent, so only that one
             ' file name is ever rewritten.
             strTest = Replace(strTest, "GDFBinary_ru_RU.dll", "GDFBinary_en_US.dll")
-            subkey.SetValue("GDFBinary", strTest)
+            electronicArtsKey.SetValue("GDFBinary", strTest)
         Catch ex As Exception
 
         End Try
@@ -164,16 +164,16 @@ Public Class Form1
 
         Try
             Dim strTest1 As String
-            strTest1 = subkey1.GetValue("GDFBinary")
+            strTest1 = eaGamesKey.GetValue("GDFBinary")
             strTest1 = Replace(strTest1, "GDFBinary_ru_RU.dll", "GDFBinary_en_US.dll")
-            subkey1.SetValue("GDFBinary", strTest1)
+            eaGamesKey.SetValue("GDFBinary", strTest1)
 
         Catch ex As Exception
 
 
         End Try
-        subkey?.Close()
-        subkey1?.Close()
+        electronicArtsKey?.Close()
+        eaGamesKey?.Close()
 If Not failed Then MessageBox.Show("Language change done!! You can now start the game and the game will function in your preferred language. If it doesn't work then please press 'check for program updates' and use the language change manually")
 
     End Sub

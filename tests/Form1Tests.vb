@@ -92,7 +92,7 @@ Public Class Form1Tests
         Assert.Contains("Language change done!!", Assert.Single(shown))
         AssertLanguage("SOFTWARE", "de_DE", "German")
         ' The keys opened for writing are closed when the handler ends.
-        For Each field In {"subkey", "subkey1"}
+        For Each field In {"electronicArtsKey", "eaGamesKey"}
             Dim handle = CType(GetType(Form1).GetField(field, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form), RegistryKey)
             Assert.Throws(Of ObjectDisposedException)(Function() handle.GetValue("Locale"))
         Next
