@@ -22,8 +22,8 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
-        Dim language As String = "en"
-        Dim language1 As String = "English"
+        Dim locale As String = "en"
+        Dim languageName As String = "English"
 
         ' Writing under HKLM needs elevation, so the check comes before any key is opened; Close
         ' does not end this handler, hence the Exit Sub.
@@ -38,55 +38,55 @@ Public Class Form1
         ' and "English" are written.
         If RadioButton1.Checked = True Then
 
-            language = "en_US"
-            language1 = "English"
+            locale = "en_US"
+            languageName = "English"
 
         End If
 
         If RadioButtonde.Checked = True Then
 
-            language = "de_DE"
-            language1 = "German"
+            locale = "de_DE"
+            languageName = "German"
 
         End If
 
 
         If RadioButtonpl.Checked = True Then
 
-            language = "pl_PL"
-            language1 = "Polish"
+            locale = "pl_PL"
+            languageName = "Polish"
 
         End If
 
 
         If RadioButtones.Checked = True Then
 
-            language = "es"
-            language1 = "Spanish"
+            locale = "es"
+            languageName = "Spanish"
 
         End If
 
 
         If RadioButtonfr.Checked = True Then
 
-            language = "fr_FR"
-            language1 = "French"
+            locale = "fr_FR"
+            languageName = "French"
 
         End If
 
 
         If RadioButtonit.Checked = True Then
 
-            language = "it_IT"
-            language1 = "Italian"
+            locale = "it_IT"
+            languageName = "Italian"
 
         End If
 
 
         If RadioButtonru.Checked = True Then
 
-            language = "ru_RU"
-            language1 = "Russian"
+            locale = "ru_RU"
+            languageName = "Russian"
 
         End If
 
@@ -120,7 +120,7 @@ Public Class Form1
 
             ' Each key is written in its own Try, so a missing key does not stop the write to the
             ' other.
-            eaGamesKey.SetValue("Locale", language)
+            eaGamesKey.SetValue("Locale", locale)
         Catch ex As Exception
             MessageBox.Show("error I think.1 The EA Games\Battlefield 3 key is missing or cannot be written, so the language change is not complete.")
             failed = True
@@ -128,7 +128,7 @@ Public Class Form1
         End Try
 
         Try
-        electronicArtsKey.SetValue("Locale", language)
+        electronicArtsKey.SetValue("Locale", locale)
         Catch ex As Exception
             MessageBox.Show("error I think.1 The Electronic Arts\Battlefield 3 key is missing or cannot be written, so the language change is not complete.")
             failed = True
@@ -137,8 +137,8 @@ Public Class Form1
 
 
         Try
-        electronicArtsKey.SetValue("Locale", language)
-        electronicArtsKey.SetValue("Language", language1)
+        electronicArtsKey.SetValue("Locale", locale)
+        electronicArtsKey.SetValue("Language", languageName)
         Catch ex As Exception
             MessageBox.Show("error I think.2 The language values of the Electronic Arts\Battlefield 3 key could not be written, so the language change is not complete.")
             failed = True
