@@ -149,12 +149,12 @@ Public Class Form1
         ' Errors here are swallowed with no message, so a missing GDFBinary value leaves the key
         ' unchanged silently.
         Try
-            Dim strTest As String
-            strTest = electronicArtsKey.GetValue("GDFBinary")
+            Dim gdfBinary As String
+            gdfBinary = electronicArtsKey.GetValue("GDFBinary")
             ' Replace returns the text unchanged when the ru_RU name is absent, so only that one
             ' file name is ever rewritten.
-            strTest = Replace(strTest, "GDFBinary_ru_RU.dll", "GDFBinary_en_US.dll")
-            electronicArtsKey.SetValue("GDFBinary", strTest)
+            gdfBinary = Replace(gdfBinary, "GDFBinary_ru_RU.dll", "GDFBinary_en_US.dll")
+            electronicArtsKey.SetValue("GDFBinary", gdfBinary)
         Catch ex As Exception
 
         End Try
@@ -163,10 +163,10 @@ Public Class Form1
 
 
         Try
-            Dim strTest1 As String
-            strTest1 = eaGamesKey.GetValue("GDFBinary")
-            strTest1 = Replace(strTest1, "GDFBinary_ru_RU.dll", "GDFBinary_en_US.dll")
-            eaGamesKey.SetValue("GDFBinary", strTest1)
+            Dim gdfBinary As String
+            gdfBinary = eaGamesKey.GetValue("GDFBinary")
+            gdfBinary = Replace(gdfBinary, "GDFBinary_ru_RU.dll", "GDFBinary_en_US.dll")
+            eaGamesKey.SetValue("GDFBinary", gdfBinary)
 
         Catch ex As Exception
 
