@@ -91,13 +91,10 @@ Public Class Form1
         End If
 
 
-        Dim ff As Boolean
         Dim failed As Boolean
         ' This folder exists only on 64-bit Windows, where 32-bit programs keep their HKLM
         ' SOFTWARE keys under Wow6432Node.
-        Dim pathExists1 As String = "C:\Program Files (x86)"
-        ff = System.IO.Directory.Exists(pathExists1)
-        If ff = True Then
+        If System.IO.Directory.Exists("C:\Program Files (x86)") Then
 
             ' Opened writable so SetValue works; OpenSubKey returns Nothing when the key is
             ' absent, and the later calls then throw into their Catch blocks.
