@@ -181,10 +181,6 @@ If Not failed Then MessageBox.Show("Language change done!! You can now start the
 
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
 
-        Dim url As String = "http://www.gameshop.example"
-
-
-
         Process.Start("http://www.gameshop.example/products/Battlefield-3-LIMITED-EDITION-CD-Key-for-Origin-%252d-Scan.html")
 
 
@@ -192,18 +188,12 @@ If Not failed Then MessageBox.Show("Language change done!! You can now start the
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
-        Dim url As String = "http://www.gameshop.example"
-
-
-
         Process.Start("http://www.gameshop.example/battlefield-3-origin/bf3lang.html")
 
 
     End Sub
 
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
-
-        Dim url As String = "http://www.gameshop.example"
 
         Process.Start("http://www.gameshop.example/products/Battlefield-3-LIMITED-EDITION-CD-Key-for-Origin-%252d-Scan.html")
 
